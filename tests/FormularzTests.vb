@@ -41,8 +41,8 @@ Public Class FormularzTests
 
     <Fact>
     Public Sub CalculationDateRedrawsTheMonthAndThePanel()
-        ' Another month first, so that the chart of today cannot pass for the one asked for.
-        f.pkrDataObl.Value = New Date(2026, 6, 1)
+        ' Cleared first, so that the chart of today cannot pass for the one asked for.
+        f.ZedGraphKontrolka.GraphPane.CurveList.Clear()
         f.pkrDataObl.Value = New Date(2026, 12, 16)
         AssertPanel(-22, -94, -99)
         Assert.Equal("Wednesday,16 December 2026", f.grpInfo.Text)
@@ -113,6 +113,7 @@ Public Class FormularzTests
     Public Sub DayBeforeBirthGivesANegativeCount()
         f.pkrDataObl.Value = New Date(1979, 12, 31)
         AssertPanel(-22, -27, -19)
+        Assert.Equal(-27, f.ZedGraphKontrolka.GraphPane.CurveList(0).Points(30).Y)
     End Sub
 
     <Fact>
