@@ -38,13 +38,13 @@ Public Class Formularz
         Return CSng(deg * PI / 180)
     End Function
     ''' <summary>
-    ''' DayOfWeek counts Sunday as 0, so Monday is 1; a Wednesday (3) steps back 2 days. The time of
-    ''' day is kept.
+    ''' DayOfWeek counts Sunday as 0, so Monday is 1; a Wednesday (3) steps back 2 days and a Sunday,
+    ''' the last day of its week, 6 days. The time of day is kept.
     ''' </summary>
     Public Function DataPoniedzialku(ByVal _data As DateTime) As DateTime
 
         Dim NowaData As DateTime = _data
-        NowaData = NowaData.AddDays(1 - _data.DayOfWeek)
+        NowaData = NowaData.AddDays(-((_data.DayOfWeek + 6) Mod 7))
 
         Return NowaData
 

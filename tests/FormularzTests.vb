@@ -62,6 +62,9 @@ Public Class FormularzTests
         Assert.Equal("Sunday" & vbCrLf & "12/20/2026", labels(6))
         Assert.All(pane.CurveList, Sub(c) Assert.Equal(7, c.Points.Count))
         Assert.Equal({-63.0, -82, -94, -100, -98, -89, -73}, Enumerable.Range(0, 7).Select(Function(i) pane.CurveList(0).Points(i).Y))
+        ' A Sunday ends the week it is shown in.
+        f.pkrDataObl.Value = New Date(2026, 12, 20)
+        Assert.Equal("Sunday" & vbCrLf & "12/20/2026", pane.XAxis.Scale.TextLabels(6))
 
         f.rbtnMiesiac.Checked = True
         AssertMonthChart("2026 December", 31)
