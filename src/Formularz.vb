@@ -13,11 +13,8 @@ Public Class Formularz
     ''' result by one; a calculation date before birth gives a negative count.
     ''' </summary>
     Private Function dlugosc_zycia(ByVal daturo As DateTime, ByVal dataobl As DateTime) As Integer
-        Dim zycie As Integer
         'obliczanie liczby dni od daty urodzenia do bierzacej daty
-        zycie = (dataobl - daturo).Days
-        'wynik funkcji
-        dlugosc_zycia = zycie
+        Return (dataobl - daturo).Days
     End Function
     Private Function procent(ByVal argument As Single) As Integer
         'funkcja ucinajaca czesc ulamkowa liczby
@@ -43,20 +40,14 @@ Public Class Formularz
     ''' </summary>
     Public Function DataPoniedzialku(ByVal _data As DateTime) As DateTime
 
-        Dim NowaData As DateTime = _data
-        NowaData = NowaData.AddDays(-((_data.DayOfWeek + 6) Mod 7))
-
-        Return NowaData
+        Return _data.AddDays(-((_data.DayOfWeek + 6) Mod 7))
 
     End Function
 
     Public Sub wykres_surowy()
         With ZedGraphKontrolka.GraphPane
 
-            Dim Zmienna_Nic As String = String.Empty ' .NET 2.0 
-
-
-            .Title.Text = Zmienna_Nic ' .NET 2.0
+            .Title.Text = String.Empty
 
             .YAxis.Title.Text = "condition"
             .XAxis.Title.Text = ""
@@ -186,7 +177,6 @@ Public Class Formularz
             .XAxis.Scale.FontSpec.IsBold = True
 
             Dim listaFizyczny, listaEmocjonalny, listaIntelektualny As New PointPairList
-            Dim dzis = Now()
 
             For i As Integer = 1 To 7
                 listaFizyczny.Add(i, wartosc_kondycji(23, dlugosc_zycia(pkrDataUrodzenia.Value, DataPoniedzialku(pkrDataObl.Value).AddDays(i - 1))))
