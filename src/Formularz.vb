@@ -95,14 +95,11 @@ Public Class Formularz
             Dim listaFizyczny, listaEmocjonalny, listaIntelektualny As New PointPairList
 
             Dim pocz_mies As Date = New Date(Rok, Miesiac, 1)
-            ' Declared as Object, so AddDays below is bound at run time; this compiles only with
-            ' Option Strict Off.
-            Dim d As Object = pocz_mies
 
             For dzien = 1 To IloscDni
                 ' Day dzien of the month is dzien - 1 days after the first; 23, 28 and 33 are the
                 ' physical, emotional and intellectual cycle lengths in days.
-                listaFizyczny.Add(dzien, wartosc_kondycji(23, dlugosc_zycia(data_urodzenia, d.adddays(dzien - 1))))
+                listaFizyczny.Add(dzien, wartosc_kondycji(23, dlugosc_zycia(data_urodzenia, pocz_mies.AddDays(dzien - 1))))
             Next
             Dim Fizyczny As LineItem = .AddCurve("Physical Cycle", listaFizyczny, Drawing.Color.DarkBlue, SymbolType.None)
             Fizyczny.Line.Width = 2
@@ -110,7 +107,7 @@ Public Class Formularz
             Fizyczny.Line.SmoothTension = 1
 
             For dzien = 1 To IloscDni
-                listaEmocjonalny.Add(dzien, wartosc_kondycji(28, dlugosc_zycia(data_urodzenia, d.adddays(dzien - 1))))
+                listaEmocjonalny.Add(dzien, wartosc_kondycji(28, dlugosc_zycia(data_urodzenia, pocz_mies.AddDays(dzien - 1))))
             Next
             Dim Emocjonalny As LineItem = .AddCurve("Emotional Cycle", listaEmocjonalny, Drawing.Color.Green, SymbolType.None)
             Emocjonalny.Line.Width = 2
@@ -118,7 +115,7 @@ Public Class Formularz
             Emocjonalny.Line.SmoothTension = 1
 
             For dzien = 1 To IloscDni
-                listaIntelektualny.Add(dzien, wartosc_kondycji(33, dlugosc_zycia(data_urodzenia, d.adddays(dzien - 1))))
+                listaIntelektualny.Add(dzien, wartosc_kondycji(33, dlugosc_zycia(data_urodzenia, pocz_mies.AddDays(dzien - 1))))
             Next
             Dim Intelektualny As LineItem = .AddCurve("Intellectual Cycle", listaIntelektualny, Drawing.Color.Red, SymbolType.None)
             Intelektualny.Line.Width = 2
